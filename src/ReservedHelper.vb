@@ -1,0 +1,6 @@
+''' <summary>
+''' Declared NotInheritable, so no other class can derive from this one.
+''' </summary>
+Public NotInheritable Class ReservedHelper
+
+End Class

@@ -1,0 +1,3 @@
+Public Module StartupModule
+
+End Module
