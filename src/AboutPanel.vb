@@ -7,6 +7,15 @@ Public NotInheritable Class AboutPanel
 
 #End Region
 
+    ''' <summary>
+    ''' The panel's message label, which MainForm sets.
+    ''' </summary>
+    Public ReadOnly Property Information As Label
+        Get
+            Return Label1
+        End Get
+    End Property
+
 #Region "Constructor"
 
     ''' <summary>

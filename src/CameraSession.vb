@@ -1,3 +1,7 @@
+Imports MetadataExtractor
+Imports MetadataExtractor.Formats.Exif
+Imports MetadataExtractor.Formats.Exif.Makernotes
+
 Public NotInheritable Class CameraSession
 
     ''' <summary>
@@ -6,7 +10,7 @@ Public NotInheritable Class CameraSession
     ''' </summary>
     Private _process As New Process()
     Public _outputText As String = String.Empty
-    Public _session As SessionData
+    Public _session As New SessionData
     Private _workerThread As System.Threading.Thread
     Private _refreshCallback As RefreshHandler
     Private _stopCallback As StopHandler
@@ -19,5 +23,66 @@ Public NotInheritable Class CameraSession
 
     Public Delegate Sub RefreshHandler()
     Public Delegate Sub StopHandler()
+
+    Public Event analyseStarted()
+    Public Event fetched()
+
+    ''' <summary>
+    ''' Connect: the helper programs that read a camera (see retriever.vb) are not in the build, so
+    ''' no camera is reached. Every value stays empty and every flag False, which MainForm shows as
+    ''' "No camera connected".
+    ''' </summary>
+    Public Sub addStart()
+        RaiseEvent analyseStarted()
+        clearSession()
+        _isConnected = False
+        _isBusy = False
+        _isRecording = False
+        _isDirty = False
+        RaiseEvent fetched()
+    End Sub
+
+    ''' <summary>
+    ''' From EXIF: reads the file's metadata into the session. Values from a file are not a
+    ''' connected camera, so _isDirty is set and _isConnected stays False. A value the file lacks,
+    ''' or a file with no readable metadata, gives an empty string.
+    ''' </summary>
+    Public Sub addAUSfromEXIF(ByVal fileName As String)
+        RaiseEvent analyseStarted()
+        clearSession()
+        _isConnected = False
+        _isBusy = False
+        _isRecording = False
+        _isDirty = True
+        Try
+            Dim directories As IReadOnlyList(Of Directory) = ImageMetadataReader.ReadMetadata(fileName)
+            _session.exifMake = readTag(Of ExifIfd0Directory)(directories, ExifDirectoryBase.TagMake)
+            _session.exifModel = readTag(Of ExifIfd0Directory)(directories, ExifDirectoryBase.TagModel)
+            _session.cameraName = _session.exifModel
+            _session.exifDateTime = readTag(Of ExifSubIfdDirectory)(directories, ExifDirectoryBase.TagDateTimeOriginal)
+            _session.exifSN = readTag(Of ExifSubIfdDirectory)(directories, ExifDirectoryBase.TagBodySerialNumber)
+            If _session.exifSN.Length = 0 Then
+                _session.exifSN = readTag(Of NikonType2MakernoteDirectory)(directories, NikonType2MakernoteDirectory.TagCameraSerialNumber)
+            End If
+            _session.cameraCounter = readTag(Of NikonType2MakernoteDirectory)(directories, NikonType2MakernoteDirectory.TagExposureSequenceNumber)
+        Catch ex As Exception
+            _lastError = ex.Message
+        End Try
+        RaiseEvent fetched()
+    End Sub
+
+    Private Sub clearSession()
+        _session = New SessionData With {.exifSN = String.Empty, .cameraName = String.Empty, .exifDateTime = String.Empty, .cameraCounter = String.Empty, .exifMake = String.Empty, .exifModel = String.Empty}
+    End Sub
+
+    Private Shared Function readTag(Of T As Directory)(ByVal directories As IReadOnlyList(Of Directory), ByVal tag As Integer) As String
+        For Each found As T In directories.OfType(Of T)()
+            Dim value As String = found.GetString(tag)
+            If Not String.IsNullOrEmpty(value) Then
+                Return value.Trim()
+            End If
+        Next
+        Return String.Empty
+    End Function
 
 End Class

@@ -1,10 +1,10 @@
 Public Class MainForm
 
-    Public WithEvents plugitCtl As PluginControl
-    Public WithEvents resultsCtl As ResultsControl
-    Public WithEvents analyseCtl As AnalyseControl
-    Public WithEvents newdriverCtl As NewDriverControl
-    Public WithEvents myRetiever As ExifRetriever
+    Public WithEvents plugitCtl As plugit
+    Public WithEvents resultsCtl As results
+    Public WithEvents analyseCtl As analyse
+    Public WithEvents newdriverCtl As AboutPanel
+    Public WithEvents myRetiever As CameraSession
 
 
     Private nativeHandle As IntPtr
@@ -17,13 +17,13 @@ Public Class MainForm
 
         Try
             'first the file has to be deleted (maybe there where errors eralier)
-            If System.IO.File.Exists(String.Concat(AppStorage.AppDataFolder, "tmp.txt")) Then
-                System.IO.File.Delete(String.Concat(AppStorage.AppDataFolder, "tmp.txt"))
+            If System.IO.File.Exists(String.Concat(AppDataStorage.AppDataFolder, "tmp.txt")) Then
+                System.IO.File.Delete(String.Concat(AppDataStorage.AppDataFolder, "tmp.txt"))
             End If
-            My.Computer.Network.DownloadFile(url, String.Concat(AppStorage.AppDataFolder, "tmp.txt"))
+            My.Computer.Network.DownloadFile(url, String.Concat(AppDataStorage.AppDataFolder, "tmp.txt"))
 
             Dim file As System.IO.StreamReader
-            file = System.IO.File.OpenText(String.Concat(AppStorage.AppDataFolder, "tmp.txt"))
+            file = System.IO.File.OpenText(String.Concat(AppDataStorage.AppDataFolder, "tmp.txt"))
             Dim message = String.Empty
             Dim line As Integer = 0
             Dim readLine As String = String.Empty
@@ -39,13 +39,13 @@ Public Class MainForm
                 line = line + 1
             Loop
             file.Close()
-            System.IO.File.Delete(String.Concat(AppStorage.AppDataFolder, "tmp.txt"))
+            System.IO.File.Delete(String.Concat(AppDataStorage.AppDataFolder, "tmp.txt"))
             'tempWithVersion is the version from the update file
             If tempWithVersion <> Application.ProductVersion Then
                 'new update available
-                updateForm.Owner = Me
-                updateForm.lbTexts.Text = message
-                updateForm.ShowDialog(Me)
+                NewVersion.Owner = Me
+                NewVersion.NotesTextBox.Text = message
+                NewVersion.ShowDialog(Me)
             End If
 
 
@@ -56,12 +56,12 @@ Public Class MainForm
     End Sub
 
     Private Sub myPremade()
-        AppStorage.EnsureAppDataFolder()
+        AppDataStorage.EnsureAppDataFolder()
 
-        Dim result = AppStorage.ReadIniValue("hkey_current_user\software\freeshuttercount", "firstUse", String.Empty)
+        Dim result = AppDataStorage.ReadIniValue("hkey_current_user\software\freeshuttercount", "firstUse", String.Empty)
         If result <> "used" Then
-            AppStorage.ReadIniValueObject("hkey_current_user\software\freeshuttercount", "firstUse", "used")
-            Dim counter As Long = AppStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
+            AppDataStorage.ReadIniValueObject("hkey_current_user\software\freeshuttercount", "firstUse", "used")
+            Dim counter As Long = AppDataStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
         End If
         ' This runs synchronously inside Load, so the form appears only after the download
         ' finishes or fails.
@@ -73,34 +73,34 @@ Public Class MainForm
         myPremade()
 
         'check for premium
-        Dim ampr As String = AppStorage.ReadIniValue("hkey_current_user\freeshuttercount", "ac2", String.Empty)
-        Dim amfp As String = AppStorage.ReadIniValue("hkey_current_user\freeshuttercount", "af1", String.Empty)
+        Dim ampr As String = AppDataStorage.ReadIniValue("hkey_current_user\freeshuttercount", "ac2", String.Empty)
+        Dim amfp As String = AppDataStorage.ReadIniValue("hkey_current_user\freeshuttercount", "af1", String.Empty)
         ' ConfigFlag must be set before any result is displayed, because both result paths read it
         ' to decide how much of the count to show.
-        If ConfigChecker.CheckRemoteStatus(ampr, amfp) Then
-            ConfigChecker.ConfigFlag = True
+        If TextUtilities.CheckRemoteStatus(ampr, amfp) Then
+            TextUtilities.ConfigFlag = True
             Me.Text = "FreeShutterCount - PREMIUM VERSION"
             tsbUnlock.Visible = False
         End If
 
         ' All four controls fill panelScreen on top of each other. Every display path sets exactly
         ' one of them visible.
-        plugitCtl = New PluginControl()
+        plugitCtl = New plugit()
         panelScreen.Controls.Add(plugitCtl)
         plugitCtl.Dock = DockStyle.Fill
         plugitCtl.Visible = True
 
-        resultsCtl = New ResultsControl
+        resultsCtl = New results
         panelScreen.Controls.Add(resultsCtl)
         resultsCtl.Dock = DockStyle.Fill
         resultsCtl.Visible = False
 
-        analyseCtl = New AnalyseControl()
+        analyseCtl = New analyse()
         panelScreen.Controls.Add(analyseCtl)
         analyseCtl.Dock = DockStyle.Fill
         analyseCtl.Visible = False
 
-        newdriverCtl = New NewDriverControl
+        newdriverCtl = New AboutPanel
         panelScreen.Controls.Add(newdriverCtl)
         newdriverCtl.Dock = DockStyle.Fill
         newdriverCtl.Visible = False
@@ -108,7 +108,7 @@ Public Class MainForm
         ' Export stays disabled until a result with a counter has been shown.
         tsbExport.Enabled = False
 
-        myRetiever = New ExifRetriever
+        myRetiever = New CameraSession
     End Sub
 
     Private Sub ToolStripStatusLabel11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -166,7 +166,7 @@ Public Class MainForm
         resultsCtl.GetFirmwareLabel.Text = myRetiever._session.exifDateTime
 
         'And now the shutter count!
-        If ConfigChecker.ConfigFlag = False Then
+        If TextUtilities.ConfigFlag = False Then
             'for none premium users only the last three digit is displayed
             resultsCtl.lblInfo.Visible = True
             resultsCtl.GetHelpTips.SetToolTip(resultsCtl.lblInfo, "is PREMIUM only")
@@ -215,7 +215,7 @@ Public Class MainForm
         Dim FileWriterL As New ReportWriter
         ' Appends one line to mycounter.txt in the app data folder each time results are
         ' displayed, so repeated reads add repeated lines.
-        FileWriterL.append(String.Concat("Camera Model:", myRetiever._session.cameraName.ToUpper, " - Serial Number:", myRetiever._session.exifSN, " - shutter count:", myRetiever._session.cameraCounter), AppStorage.AppDataFolder & "mycounter.txt")
+        FileWriterL.append(String.Concat("Camera Model:", myRetiever._session.cameraName.ToUpper, " - Serial Number:", myRetiever._session.exifSN, " - shutter count:", myRetiever._session.cameraCounter), AppDataStorage.AppDataFolder & "mycounter.txt")
 
     End Sub
 
@@ -284,7 +284,7 @@ Public Class MainForm
                     resultsCtl.GetFirmwareLabel.Text = myRetiever._session.exifDateTime
 
                     'And now the shutter count!
-                    If ConfigChecker.ConfigFlag = False Then
+                    If TextUtilities.ConfigFlag = False Then
                         'for none premium users only the last three digit is displayed
                         resultsCtl.lblInfo.Visible = True
                         resultsCtl.GetHelpTips.SetToolTip(resultsCtl.lblInfo, "is PREMIUM only")
@@ -322,7 +322,7 @@ Public Class MainForm
                     'write the mine file
 
                     Dim FileWriterL As New ReportWriter
-                    FileWriterL.append(String.Concat("Camera Model:", myRetiever._session.cameraName.ToUpper, " - Serial Number:", myRetiever._session.exifSN, " - shutter count:", myRetiever._session.cameraCounter), AppStorage.AppDataFolder & "mycounter.txt")
+                    FileWriterL.append(String.Concat("Camera Model:", myRetiever._session.cameraName.ToUpper, " - Serial Number:", myRetiever._session.exifSN, " - shutter count:", myRetiever._session.cameraCounter), AppDataStorage.AppDataFolder & "mycounter.txt")
                 End If
             End If
         Catch ex As Exception
@@ -333,8 +333,8 @@ Public Class MainForm
 
     Private Sub showunLock(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripStatusLabel17.Click
         Try
-            unLock.Owner = Me
-            unLock.ShowDialog(Me)
+            NewVersion.Owner = Me
+            NewVersion.ShowDialog(Me)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -346,7 +346,7 @@ Public Class MainForm
 
     Private Sub writeConfig(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Dim count As Long = AppStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
+            Dim count As Long = AppDataStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
         Catch ex As Exception
             Exit Sub
         End Try
@@ -363,19 +363,19 @@ Public Class MainForm
     End Sub
 
     Private Sub myPluginplugoutVoid(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbUnlock.Click
-        plugInOutForm.Owner = Me
-        plugInOutForm.ShowDialog(Me)
+        purchase.Owner = Me
+        purchase.ShowDialog(Me)
     End Sub
 
 
     Private Sub showAboutBox(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        aboutForm.Owner = Me
-        aboutForm.ShowDialog(Me)
+        about.Owner = Me
+        about.ShowDialog(Me)
     End Sub
 
     Private Sub showHelp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        helpForm.Owner = Me
-        helpForm.ShowDialog(Me)
+        compatibility.Owner = Me
+        compatibility.ShowDialog(Me)
     End Sub
 
 

@@ -87,13 +87,13 @@ Public Class purchase
         End If
 
         ' On a failed check nothing is saved and the dialog stays open for another try.
-        If (ConfigChecker.CheckRemoteStatus(Email, Key)) Then
-            AppStorage.ReadIniValueObject(My.Resources.current_keyfile, My.Resources.current_skeyEmail, Email)
-            AppStorage.ReadIniValueObject(My.Resources.current_keyfile, My.Resources.current_skeyKey, Key)
+        If (TextUtilities.CheckRemoteStatus(Email, Key)) Then
+            AppDataStorage.ReadIniValueObject(My.Resources.current_keyfile, My.Resources.current_skeyEmail, Email)
+            AppDataStorage.ReadIniValueObject(My.Resources.current_keyfile, My.Resources.current_skeyKey, Key)
             btnRegister.Visible = False
-            ConfigChecker.ConfigFlag = True
-            Form1.Text = My.Resources.current_value_pro
-            Form1.paypal.Visible = False
+            TextUtilities.ConfigFlag = True
+            MainForm.Text = My.Resources.current_value_pro
+            MainForm.ToolStripStatusLabel3.Visible = False
 
             Me.Close()
         End If

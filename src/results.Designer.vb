@@ -31,6 +31,15 @@ Partial Class results
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
+        Me.components = New System.ComponentModel.Container
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.GetModelLabel = New System.Windows.Forms.Label
+        Me.GetManufacturerLabel = New System.Windows.Forms.Label
+        Me.GetOwnerLabel = New System.Windows.Forms.Label
+        Me.lblInfo = New System.Windows.Forms.Label
+        Me.GetHelpTips = New System.Windows.Forms.ToolTip(Me.components)
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -47,10 +56,21 @@ Partial Class results
         Me.TableLayoutPanel1.Controls.Add(Me.Label2, 0, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.Label3, 0, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.Label4, 0, 3)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.GetModelLabel, 1, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label9, 0, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.GetManufacturerLabel, 1, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label10, 0, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.GetOwnerLabel, 1, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblInfo, 1, 7)
         Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
-        Me.TableLayoutPanel1.RowCount = 4
+        Me.TableLayoutPanel1.RowCount = 8
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
@@ -155,6 +175,72 @@ Partial Class results
         Me.Label4.Text = "Analyse:"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.Name = "Label8"
+        Me.Label8.TabIndex = 8
+        Me.Label8.Text = "Model:"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'GetModelLabel
+        '
+        Me.GetModelLabel.AutoSize = True
+        Me.GetModelLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetModelLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GetModelLabel.Name = "GetModelLabel"
+        Me.GetModelLabel.TabIndex = 9
+        Me.GetModelLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.Name = "Label9"
+        Me.Label9.TabIndex = 10
+        Me.Label9.Text = "Manufacturer:"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'GetManufacturerLabel
+        '
+        Me.GetManufacturerLabel.AutoSize = True
+        Me.GetManufacturerLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetManufacturerLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GetManufacturerLabel.Name = "GetManufacturerLabel"
+        Me.GetManufacturerLabel.TabIndex = 11
+        Me.GetManufacturerLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.Name = "Label10"
+        Me.Label10.TabIndex = 12
+        Me.Label10.Text = "Owner:"
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'GetOwnerLabel
+        '
+        Me.GetOwnerLabel.AutoSize = True
+        Me.GetOwnerLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GetOwnerLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GetOwnerLabel.Name = "GetOwnerLabel"
+        Me.GetOwnerLabel.TabIndex = 13
+        Me.GetOwnerLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lblInfo
+        '
+        Me.lblInfo.AutoSize = True
+        Me.lblInfo.ForeColor = System.Drawing.Color.Red
+        Me.lblInfo.Name = "lblInfo"
+        Me.lblInfo.TabIndex = 14
+        Me.lblInfo.Text = "is PREMIUM only"
+        Me.lblInfo.Visible = False
+        '
         'results
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -177,5 +263,13 @@ Partial Class results
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents GetModelLabel As System.Windows.Forms.Label
+    Friend WithEvents GetManufacturerLabel As System.Windows.Forms.Label
+    Friend WithEvents GetOwnerLabel As System.Windows.Forms.Label
+    Friend WithEvents lblInfo As System.Windows.Forms.Label
+    Friend WithEvents GetHelpTips As System.Windows.Forms.ToolTip
 
 End Class

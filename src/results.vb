@@ -4,6 +4,24 @@
 ''' </summary>
 Public Class results
 
+    Public ReadOnly Property GetSerialLabel As Label
+        Get
+            Return serialLbl
+        End Get
+    End Property
+
+    Public ReadOnly Property GetShutterCountLabel As Label
+        Get
+            Return Label5
+        End Get
+    End Property
+
+    Public ReadOnly Property GetFirmwareLabel As Label
+        Get
+            Return Label6
+        End Get
+    End Property
+
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
 
     End Sub
