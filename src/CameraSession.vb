@@ -33,12 +33,7 @@ Public NotInheritable Class CameraSession
     ''' "No camera connected".
     ''' </summary>
     Public Sub addStart()
-        RaiseEvent analyseStarted()
-        clearSession()
-        _isConnected = False
-        _isBusy = False
-        _isRecording = False
-        _isDirty = False
+        startFetch(False)
         RaiseEvent fetched()
     End Sub
 
@@ -48,12 +43,7 @@ Public NotInheritable Class CameraSession
     ''' or a file with no readable metadata, gives an empty string.
     ''' </summary>
     Public Sub addAUSfromEXIF(ByVal fileName As String)
-        RaiseEvent analyseStarted()
-        clearSession()
-        _isConnected = False
-        _isBusy = False
-        _isRecording = False
-        _isDirty = True
+        startFetch(True)
         Try
             Dim directories As IReadOnlyList(Of Directory) = ImageMetadataReader.ReadMetadata(fileName)
             _session.exifMake = readTag(Of ExifIfd0Directory)(directories, ExifDirectoryBase.TagMake)
@@ -71,8 +61,17 @@ Public NotInheritable Class CameraSession
         RaiseEvent fetched()
     End Sub
 
-    Private Sub clearSession()
+    ''' <summary>
+    ''' Raises analyseStarted, empties every value and clears every flag; only values read from a
+    ''' file set _isDirty.
+    ''' </summary>
+    Private Sub startFetch(ByVal fromFile As Boolean)
+        RaiseEvent analyseStarted()
         _session = New SessionData With {.exifSN = String.Empty, .cameraName = String.Empty, .exifDateTime = String.Empty, .cameraCounter = String.Empty, .exifMake = String.Empty, .exifModel = String.Empty}
+        _isConnected = False
+        _isBusy = False
+        _isRecording = False
+        _isDirty = fromFile
     End Sub
 
     Private Shared Function readTag(Of T As Directory)(ByVal directories As IReadOnlyList(Of Directory), ByVal tag As Integer) As String
