@@ -413,6 +413,7 @@ Public Class MainForm
     End Sub
 
     Private Sub gotoScouty(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel6.Click
+        checkUpdate()
     End Sub
 
 End Class
