@@ -48,9 +48,10 @@ Public NotInheritable Class ObserverList
     Public Sub Remove(ByVal item As ICameraEvents)
 
         Dim index As Integer
+        Dim found As Boolean = False
 
         ' Tableau vide ???
-        If lastIndex <= 0 Then
+        If lastIndex < 0 Then
             ReDim items(-1)
             lastIndex = -1
             Exit Sub
@@ -60,6 +61,7 @@ Public NotInheritable Class ObserverList
         For index = 0 To lastIndex
             ' Entries match by reference, not by Equals.
             If items(index) Is item Then
+                found = True
                 ' --- On décale tous les éléments ---
                 Do While index < lastIndex
                     items(index) = items(index + 1)
@@ -67,6 +69,11 @@ Public NotInheritable Class ObserverList
                 Loop
             End If
         Next
+
+        ' A listener that is not in the list leaves it as it is.
+        If Not found Then
+            Exit Sub
+        End If
 
         ' --- On vire la dernière case du tableau ---
         items(lastIndex) = Nothing
