@@ -147,7 +147,7 @@ Friend Module AppDataStorage
                     Exit Do
                 End If
                 Try
-                    names.Add(text.Substring(previous + 1, position - previous))
+                    names.Add(text.Substring(previous + 1, position - previous - 1))
                 Catch ex As Exception
                 End Try
                 previous = position
