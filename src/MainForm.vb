@@ -225,12 +225,12 @@ Public Class MainForm
     ''' </summary>
     Private Sub getButtonClicked() Handles myRetiever.fetched
         Try
-            ' plausibility must run before the Length checks and label assignments below, so empty
-            ' fields are already "n/a" by then.
-            plausibility()
             ' Re-enables the buttons that connectToServer disabled while the fetch was running.
             tsbConnect.Enabled = True
             tsbFromExif.Enabled = True
+            ' plausibility must run before the Length checks and label assignments below, so empty
+            ' fields are already "n/a" by then.
+            plausibility()
 
             If myRetiever._session.cameraName IsNot Nothing Then
                 ' Model names longer than 32 characters are cut to the first 32 before display and
