@@ -268,8 +268,8 @@ Public Class MainForm
                     plugitCtl.myFreeText.Text = "Camera busy, try to reconnect"
                     tsbExport.Enabled = False
                 Else
-                    ' This repeats the display logic of displayResults, except that export stays
-                    ' enabled even when the counter is empty.
+                    ' This repeats the display logic of displayResults, including switching export
+                    ' back off when the counter is empty.
                     plugitCtl.Visible = False
                     resultsCtl.Visible = True
                     analyseCtl.Visible = False
@@ -305,6 +305,7 @@ Public Class MainForm
                         Else
                             'no counter
                             resultsCtl.GetShutterCountLabel.Text = "###"
+                            tsbExport.Enabled = False
                         End If
 
 
@@ -313,6 +314,7 @@ Public Class MainForm
                             resultsCtl.GetShutterCountLabel.Text = myRetiever._session.cameraCounter
                         Else
                             resultsCtl.GetShutterCountLabel.Text = "###"
+                            tsbExport.Enabled = False
                         End If
                         resultsCtl.lblInfo.Visible = False
                         resultsCtl.GetHelpTips.SetToolTip(resultsCtl.lblInfo, String.Empty)
