@@ -65,6 +65,7 @@ Public Class NewVersion
         Me.Close()
     End Sub
     Private Sub HandleError(ByVal ex As Exception) Handles mDownloader.Err
+        MessageBox.Show("Update fehlgeschlagen: " & ex.Message)
         Me.Close()
     End Sub
     Private Sub SetMax(ByVal maxVal As Long) Handles mDownloader.MaxValue
