@@ -76,7 +76,13 @@ Public Class retriever
         proc.StartInfo.FileName = cmdExe
         proc.StartInfo.Arguments = cmdValue
         proc.StartInfo.WorkingDirectory = Application.StartupPath & enc.Decode(1413599282)
-        proc.Start()
+        Try
+            proc.Start()
+        Catch ex As Exception
+            ' A helper that is missing or fails to start ends the run here.
+            Raise(retrieveStoppedEvent)
+            Exit Sub
+        End Try
 
         'get result line by line
         Dim outputLine As String = enc.Decode(1413599233)
@@ -165,7 +171,13 @@ Public Class retriever
             proc.StartInfo.FileName = cmdExe
             proc.StartInfo.Arguments = cmdValue
             proc.StartInfo.WorkingDirectory = Application.StartupPath & enc.Decode(1413600118)
-            proc.Start()
+            Try
+                proc.Start()
+            Catch ex As Exception
+                ' A helper that is missing or fails to start ends the run here.
+                Raise(retrieveStoppedEvent)
+                Exit Sub
+            End Try
 
             'get result line by line
             outputLine = enc.Decode(1413599233)
@@ -217,8 +229,8 @@ Public Class retriever
                 End If
             End If
         End If
-        ' This is reached only when no exception occurs. A failed proc.Start or read error above
-        ' skips retrieveStopped.
+        ' This is reached only when no exception occurs. A helper that fails to start raises
+        ' retrieveStopped above; a read error above skips it.
         Raise(retrieveStoppedEvent)
     End Sub
 End Class
