@@ -71,7 +71,7 @@ Public Class retriever
         'launch command line
         proc.StartInfo.UseShellExecute = False
         proc.StartInfo.RedirectStandardOutput = True
-        proc.StartInfo.RedirectStandardError = True
+        proc.StartInfo.RedirectStandardError = False
         proc.StartInfo.CreateNoWindow = True
         proc.StartInfo.FileName = cmdExe
         proc.StartInfo.Arguments = cmdValue
