@@ -47,7 +47,7 @@ Friend Module ImageResources
         resourceCulture = value
     End Sub
 
-    Friend Function GetBitmap01() As Global.System.Drawing.Bitmap
+    Friend Function GetHelpImage() As Global.System.Drawing.Bitmap
         ' A missing entry gives Nothing, which the cast passes through; an entry of another type
         ' raises InvalidCastException, and a missing resource set raises
         ' MissingManifestResourceException.
@@ -55,7 +55,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap02() As Global.System.Drawing.Bitmap
+    Friend Function GetProEditionImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214564), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -90,12 +90,12 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap08() As Global.System.Drawing.Bitmap
+    Friend Function GetCompatibilityImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638221054), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap09() As Global.System.Drawing.Bitmap
+    Friend Function GetConnectImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214605), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -105,7 +105,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap11() As Global.System.Drawing.Bitmap
+    Friend Function GetHeaderBackground() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214186), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -120,7 +120,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap14() As Global.System.Drawing.Bitmap
+    Friend Function GetExportImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214157), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -145,7 +145,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap19() As Global.System.Drawing.Bitmap
+    Friend Function GetPluginImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214213), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -155,7 +155,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap21() As Global.System.Drawing.Bitmap
+    Friend Function GetFromExifImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214306), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
@@ -170,7 +170,7 @@ Friend Module ImageResources
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function
 
-    Friend Function GetBitmap24() As Global.System.Drawing.Bitmap
+    Friend Function GetUnlockImage() As Global.System.Drawing.Bitmap
         Dim obj As Object = GetResourceManager().GetObject(ResourceStrings.ResolveString(-638214386), resourceCulture)
         Return CType(obj, Global.System.Drawing.Bitmap)
     End Function

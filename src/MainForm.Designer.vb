@@ -90,7 +90,7 @@ Partial Class MainForm
         '
         'tsbConnect
         '
-        Me.tsbConnect.Image = ImageResources.GetBitmap09()
+        Me.tsbConnect.Image = ImageResources.GetConnectImage()
         Me.tsbConnect.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbConnect.Name = "tsbConnect"
         Me.tsbConnect.Size = New System.Drawing.Size(56, 51)
@@ -99,7 +99,7 @@ Partial Class MainForm
         '
         'tsbFromExif
         '
-        Me.tsbFromExif.Image = ImageResources.GetBitmap21()
+        Me.tsbFromExif.Image = ImageResources.GetFromExifImage()
         Me.tsbFromExif.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbFromExif.Name = "tsbFromExif"
         Me.tsbFromExif.Size = New System.Drawing.Size(61, 51)
@@ -109,7 +109,7 @@ Partial Class MainForm
         '
         'tsbUnlock
         '
-        Me.tsbUnlock.Image = ImageResources.GetBitmap24()
+        Me.tsbUnlock.Image = ImageResources.GetUnlockImage()
         Me.tsbUnlock.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbUnlock.Name = "tsbUnlock"
         Me.tsbUnlock.Size = New System.Drawing.Size(48, 51)
@@ -119,7 +119,7 @@ Partial Class MainForm
         'tsbExport
         '
         Me.tsbExport.Enabled = False
-        Me.tsbExport.Image = ImageResources.GetBitmap14()
+        Me.tsbExport.Image = ImageResources.GetExportImage()
         Me.tsbExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbExport.Name = "tsbExport"
         Me.tsbExport.Size = New System.Drawing.Size(69, 51)
@@ -134,7 +134,7 @@ Partial Class MainForm
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.Image = ImageResources.GetBitmap19()
+        Me.ToolStripButton1.Image = ImageResources.GetPluginImage()
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(71, 51)
@@ -148,7 +148,7 @@ Partial Class MainForm
         '
         'ToolStripButton3
         '
-        Me.ToolStripButton3.Image = ImageResources.GetBitmap01()
+        Me.ToolStripButton3.Image = ImageResources.GetHelpImage()
         Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton3.Name = "ToolStripButton3"
         Me.ToolStripButton3.Size = New System.Drawing.Size(44, 51)
@@ -186,7 +186,7 @@ Partial Class MainForm
         'Panel1
         '
         Me.Panel1.BackColor = System.Drawing.Color.Black
-        Me.Panel1.BackgroundImage = ImageResources.GetBitmap11()
+        Me.Panel1.BackgroundImage = ImageResources.GetHeaderBackground()
         Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Margin = New System.Windows.Forms.Padding(0)

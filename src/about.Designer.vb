@@ -182,9 +182,9 @@ Partial Class about
         '
         'PictureBox1
         '
-        Me.PictureBox1.BackgroundImage = ImageResources.GetBitmap02()
+        Me.PictureBox1.BackgroundImage = ImageResources.GetProEditionImage()
         Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.PictureBox1.InitialImage = ImageResources.GetBitmap02()
+        Me.PictureBox1.InitialImage = ImageResources.GetProEditionImage()
         Me.PictureBox1.Location = New System.Drawing.Point(13, 23)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(120, 53)
@@ -195,7 +195,7 @@ Partial Class about
         '
         Me.Panel2.AutoSize = True
         Me.Panel2.BackColor = System.Drawing.Color.DimGray
-        Me.Panel2.BackgroundImage = ImageResources.GetBitmap11()
+        Me.Panel2.BackgroundImage = ImageResources.GetHeaderBackground()
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.LinkLabel2)
         Me.Panel2.Controls.Add(Me.LinkLabel1)

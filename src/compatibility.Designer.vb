@@ -31,9 +31,9 @@ Partial Class compatibility
         '
         'PictureBox1
         '
-        Me.PictureBox1.BackgroundImage = ImageResources.GetBitmap08()
+        Me.PictureBox1.BackgroundImage = ImageResources.GetCompatibilityImage()
         Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.PictureBox1.InitialImage = ImageResources.GetBitmap08()
+        Me.PictureBox1.InitialImage = ImageResources.GetCompatibilityImage()
         Me.PictureBox1.Location = New System.Drawing.Point(15, 46)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(565, 569)

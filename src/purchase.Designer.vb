@@ -60,7 +60,7 @@ Partial Class purchase
         '
         Me.Panel2.AutoSize = True
         Me.Panel2.BackColor = System.Drawing.Color.DimGray
-        Me.Panel2.BackgroundImage = ImageResources.GetBitmap11()
+        Me.Panel2.BackgroundImage = ImageResources.GetHeaderBackground()
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.PictureBox1)
         Me.Panel2.Controls.Add(Me.Label1)
@@ -76,7 +76,7 @@ Partial Class purchase
         '
         Me.PictureBox1.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox1.Image = ImageResources.GetBitmap24()
+        Me.PictureBox1.Image = ImageResources.GetUnlockImage()
         Me.PictureBox1.Location = New System.Drawing.Point(22, 81)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(43, 41)
@@ -120,7 +120,7 @@ Partial Class purchase
         'PictureBox2
         '
         Me.PictureBox2.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox2.Image = ImageResources.GetBitmap02()
+        Me.PictureBox2.Image = ImageResources.GetProEditionImage()
         Me.PictureBox2.Location = New System.Drawing.Point(107, 19)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(238, 97)
