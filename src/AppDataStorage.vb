@@ -108,7 +108,7 @@ Friend Module AppDataStorage
         Return result
     End Function
 
-    Public Function WriteIniValue(ByVal fileName As String, ByVal workingDirectory As String, ByVal value As String) As Long
+    Public Function OpenWithShell(ByVal fileName As String, ByVal workingDirectory As String, ByVal value As String) As Long
         Dim handle As Integer = 0
         Dim result As Long
         Dim operation As String = ResourceStrings.ResolveString(-638215023)

@@ -61,7 +61,7 @@ Public Class MainForm
         Dim result = AppDataStorage.ReadIniValue("hkey_current_user\software\freeshuttercount", "firstUse", String.Empty)
         If result <> "used" Then
             AppDataStorage.ReadIniValueObject("hkey_current_user\software\freeshuttercount", "firstUse", "used")
-            Dim counter As Long = AppDataStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
+            AppDataStorage.OpenWithShell("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
         End If
         ' This runs synchronously inside Load, so the form appears only after the download
         ' finishes or fails.
@@ -348,7 +348,7 @@ Public Class MainForm
 
     Private Sub writeConfig(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Dim count As Long = AppDataStorage.WriteIniValue("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
+            AppDataStorage.OpenWithShell("hkey_current_user\software\freeshuttercount", String.Empty, String.Empty)
         Catch ex As Exception
             Exit Sub
         End Try

@@ -50,7 +50,7 @@ Public Class NewVersion
 
     Private Sub DownloadCompleted() Handles mDownloader.Completed
         Me.ProgressIndicator.Value = Me.ProgressIndicator.Maximum
-        Dim recs As Long = AppDataStorage.WriteIniValue(AppDataStorage.AppDataFolder & AppServices.ManifestFilename, String.Empty, String.Empty)
+        AppDataStorage.OpenWithShell(AppDataStorage.AppDataFolder & AppServices.ManifestFilename, String.Empty, String.Empty)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         ' Application.Exit returns at once, so the process kill and Close below still run.
         Application.Exit()

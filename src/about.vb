@@ -24,7 +24,7 @@ Public Class about
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
-            Dim iRet As Long = AppDataStorage.WriteIniValue("Credit for Canon interface", String.Empty, String.Empty)
+            AppDataStorage.OpenWithShell("Credit for Canon interface", String.Empty, String.Empty)
         Catch ex As Exception
 
         End Try
@@ -61,7 +61,7 @@ Public Class about
 
     Private Sub LinkLabel2_LinkClicked1(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Try
-            Dim iRet As Long = AppDataStorage.WriteIniValue("https://www.interface-credits.example/", String.Empty, String.Empty)
+            AppDataStorage.OpenWithShell("https://www.interface-credits.example/", String.Empty, String.Empty)
         Catch ex As Exception
 
         End Try
