@@ -100,7 +100,7 @@ Friend Module AppDataStorage
         Return result
     End Function
 
-    Public Function ReadIniValueDefault(ByVal section As String, ByVal key As String) As Object
+    Public Function DeleteIniValue(ByVal section As String, ByVal key As String) As Object
         Dim result As Object
         Dim value As String = Nothing
         ' Passing Nothing as the value makes WritePrivateProfileString delete the key.
