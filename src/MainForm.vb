@@ -55,7 +55,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub myPremade()
+    Private Sub prepareStartup()
         AppDataStorage.EnsureAppDataFolder()
 
         Dim result = AppDataStorage.ReadIniValue("hkey_current_user\software\freeshuttercount", "firstUse", String.Empty)
@@ -70,7 +70,7 @@ Public Class MainForm
 
 
     Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        myPremade()
+        prepareStartup()
 
         'check for premium
         Dim ampr As String = AppDataStorage.ReadIniValue("hkey_current_user\freeshuttercount", "ac2", String.Empty)
@@ -223,9 +223,9 @@ Public Class MainForm
     ''' Raised by the retriever when a fetch finishes, for both the camera connection and the EXIF
     ''' path.
     ''' </summary>
-    Private Sub getButtonClicked() Handles myRetiever.fetched
+    Private Sub showFetchResult() Handles myRetiever.fetched
         Try
-            ' Re-enables the buttons that connectToServer disabled while the fetch was running.
+            ' Re-enables the buttons that connectCamera disabled while the fetch was running.
             tsbConnect.Enabled = True
             tsbFromExif.Enabled = True
             ' plausibility must run before the Length checks and label assignments below, so empty
@@ -333,7 +333,7 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub showunLock(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripStatusLabel17.Click
+    Private Sub showNewVersion(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripStatusLabel17.Click
         Try
             NewVersion.Owner = Me
             NewVersion.ShowDialog(Me)
@@ -354,8 +354,8 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub connectToServer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbConnect.Click
-        ' Disables the toolbar so no second fetch can start. getButtonClicked re-enables the
+    Private Sub connectCamera(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbConnect.Click
+        ' Disables the toolbar so no second fetch can start. showFetchResult re-enables the
         ' buttons when the fetched event arrives.
         tsbConnect.Enabled = False
         tsbExport.Enabled = False
@@ -364,7 +364,7 @@ Public Class MainForm
         myRetiever.addStart()
     End Sub
 
-    Private Sub myPluginplugoutVoid(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbUnlock.Click
+    Private Sub showPurchase(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbUnlock.Click
         purchase.Owner = Me
         purchase.ShowDialog(Me)
     End Sub
@@ -398,7 +398,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub myCounterFromEXImax(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbFromExif.Click
+    Private Sub readFromExif(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbFromExif.Click
         OpenFileDialog1.Filter = "RAW files|*.nef;*.dng;*.crw;*.cr2;*.jpg;*.jpeg;*.png"
         OpenFileDialog1.Title = "Let FreeShuttercount show the camera counter read from a RAW file"
         OpenFileDialog1.FileName = String.Empty
