@@ -7,7 +7,7 @@ Friend Module PathHelpers
     ''' none. With the separator at position 3 of a 5-character path, the result is the first 3
     ''' characters.
     ''' </summary>
-    Public Function TrimTrailingSlash(ByVal Path As String) As String
+    Public Function StripFileName(ByVal Path As String) As String
 
         Dim TempPath As String = New String(CType(String.Empty, Char()))
         Dim I As Integer = Path.Length
@@ -23,7 +23,7 @@ Friend Module PathHelpers
 
         Loop
 
-        TrimTrailingSlash = TempPath
+        StripFileName = TempPath
 
     End Function
 
