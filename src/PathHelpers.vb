@@ -9,7 +9,7 @@ Friend Module PathHelpers
     ''' </summary>
     Public Function StripFileName(ByVal Path As String) As String
 
-        Dim TempPath As String = New String(CType(String.Empty, Char()))
+        Dim TempPath As String = String.Empty
         Dim I As Integer = Path.Length
         Do While I >= 1
             If Mid(Path, I, 1) = ResourceStrings.ResolveString(-638214973) Then
