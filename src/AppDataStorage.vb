@@ -96,27 +96,22 @@ Friend Module AppDataStorage
     Public Function ReadIniValueObject(ByVal section As String, ByVal key As String, ByVal value As String) As Object
         ' Writes value under section and key in the settings file and returns the API result
         ' boxed.
-        Dim result As Object = WritePrivateProfileString(section, key, value, settingsFile)
-        Return result
+        Return WritePrivateProfileString(section, key, value, settingsFile)
     End Function
 
     Public Function DeleteIniValue(ByVal section As String, ByVal key As String) As Object
-        Dim result As Object
         Dim value As String = Nothing
         ' Passing Nothing as the value makes WritePrivateProfileString delete the key.
-        result = WritePrivateProfileString(section, key, value, settingsFile)
-        Return result
+        Return WritePrivateProfileString(section, key, value, settingsFile)
     End Function
 
     Public Function OpenWithShell(ByVal fileName As String, ByVal workingDirectory As String, ByVal value As String) As Long
         Dim handle As Integer = 0
-        Dim result As Long
         Dim operation As String = ResourceStrings.ResolveString(-638215023)
         Dim parameters As String = String.Empty
         ' Opens fileName through the shell with the resolved verb, in workingDirectory, using show
         ' command 1.
-        result = ShellExecute(handle, operation, fileName, parameters, workingDirectory, 1)
-        Return result
+        Return ShellExecute(handle, operation, fileName, parameters, workingDirectory, 1)
     End Function
 
     Public Function GetIniSectionNames() As ArrayList
