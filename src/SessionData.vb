@@ -4,7 +4,7 @@ Public NotInheritable Class SessionData
     Public cameraName As String
     Public exifDateTime As String
     ''' <summary>
-    ''' Only the description starts as an empty string; the other text fields start as Nothing.
+    ''' Only cameraCounter starts as an empty string; the other text fields start as Nothing.
     ''' </summary>
     Public cameraCounter As String = String.Empty
     Public exifMake As String
